@@ -627,6 +627,8 @@ Public Class Form1
             Return Nothing
         End If
         With DataGridView1
+            ' Unbinding first makes the grid build its columns anew for the new table.
+            .DataSource = Nothing
             .DataSource = BindingSource1
             .Visible = True
             .ClearSelection()
@@ -782,7 +784,7 @@ Public Class Form1
 
             With DataGridView1
                 .ColumnHeadersDefaultCellStyle.BackColor = Color.FromArgb(0, 192, 192)
-                .Columns("Event").Visible = False
+                .Columns("event").Visible = False
                 .Columns("Date Sent").DefaultCellStyle.Format = "dd MMM yyyy HH:mm"
                 .Columns("JobNumber").Visible = False
                 .Columns("ClientId").Visible = False
