@@ -28,7 +28,7 @@ Namespace RSObjectModel
         Public ReadOnly Property DataServer As New DataServer
         Public ReadOnly Property Datasave As New Datasave
 
-        Friend Shared Function Open() As MySqlConnection
+        Public Shared Function Open() As MySqlConnection
             Dim connection As New MySqlConnection(If(Environment.GetEnvironmentVariable("MYDASHBOARD_DB"),
                 "Server=localhost;Port=3307;Database=mydashboard;User ID=dashboard;Password=dashboard"))
             connection.Open()
