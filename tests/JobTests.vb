@@ -5,9 +5,8 @@ Public Class JobTests
     <Fact>
     Public Sub OpensWithTheConsultantsCountsOfThisWeek()
         SeedWeek()
-        Dim status As String = Nothing
         Dim form As Form1 = Nothing
-        status = Output(Sub() form = Open("Alice Smith"))
+        Dim status As String = Output(Sub() form = Open("Alice Smith"))
         Using form
             Assert.Equal("Alice Smith", form.Label2.Text)
             Assert.Equal("This Week", form.Label21.Text)
@@ -39,7 +38,6 @@ Public Class JobTests
     <Fact>
     Public Sub RefreshRecountsOnceTheFormHasLoaded()
         SeedUser("Alice Smith", "AS")
-        Example.Program.SignIn("Alice Smith", False, False)
         Using notLoaded As New Form1
             Assert.Equal("", Output(Sub() notLoaded.RefreshData()))
         End Using
