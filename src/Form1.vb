@@ -590,7 +590,7 @@ Public Class Form1
         Dim eDate As String = endDate.ToString("yyyy-MM-ddT23:59:59")
         If IsMEP Then
             query = String.Format("Select ShortUser as Consultant, Contacts.DisplayName as Name, Contacts.Type as 'Contact Type', Subject, LogDate as CallDate, Contacts.ContactId, Contacts.Descriptor From LogItems INNER JOIN
-             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND Tag=5 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
+             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND LogItems.Type=5 AND Tag=5 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
         Else
             query = String.Format("SELECT Contacts.ContactId, Contacts.DisplayName as Name, LogDate as CallDate, Subject FROM LogItems INNER JOIN Contacts ON LogItems.ItemId = Contacts.ContactId WHERE (LogItems.Type = 5 OR LogItems.Type = 6) 
                             AND (LogItems.Icon = 2 OR LogItems.Icon = 14) AND (Contacts.Descriptor = 2
@@ -717,11 +717,11 @@ Public Class Form1
             ' tag 1 with MEP, and otherwise lists every Icon 14 entry.
             query = String.Format("Select ShortUser as Consultant, Contacts.DisplayName as Name, Contacts.Type as 'Contact Type', Subject, LogDate as 'Call Date', Contacts.ContactId, Contacts.Descriptor From LogItems INNER JOIN
              Contacts ON LogItems.ItemId = Contacts.ContactId 
-             Where Icon = 14 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' and (Subject like 'business develop%' OR Subject Like 'BD%') Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
+             Where Icon = 14 AND LogItems.Type=5 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' and (Subject like 'business develop%' OR Subject Like 'BD%') Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
 
         ElseIf IsMEP Then
             query = String.Format("Select ShortUser as Consultant, Contacts.DisplayName as Name, Contacts.Type as 'Contact Type', Subject, LogDate as 'Call Date', Contacts.ContactId, Contacts.Descriptor From LogItems INNER JOIN
-             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND Tag=1 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
+             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND LogItems.Type=5 AND Tag=1 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
         Else
             query = String.Format("Select ShortUser as Consultant, Contacts.DisplayName as Name, Contacts.Type as 'Contact Type', Subject, LogDate as 'Call Date', Contacts.ContactId, Contacts.Descriptor From LogItems INNER JOIN
              Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
@@ -837,7 +837,7 @@ Public Class Form1
     Private Sub Panel16_Click(sender As Object, e As EventArgs) Handles Panel16.Click, Label28.Click, Label26.Click
         currentPanelTag = Panel16.Tag
         Dim query As String = String.Format("Select ShortUser as Consultant, Contacts.DisplayName as Name, Contacts.Type as 'Contact Type', Subject, LogDate as 'Call Date', Contacts.ContactId, Contacts.Descriptor From LogItems INNER JOIN
-             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND Tag=9 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
+             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND LogItems.Type=5 AND Tag=9 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
 
         If ShowDrillTable(query) IsNot Nothing Then
             With DataGridView1
@@ -852,7 +852,7 @@ Public Class Form1
     Private Sub Panel17_Click(sender As Object, e As EventArgs) Handles Panel17.Click, Label29.Click, Label27.Click
         currentPanelTag = Panel17.Tag
         Dim query As String = String.Format("Select ShortUser as Consultant, Contacts.DisplayName as Name, Contacts.Type as 'Contact Type', Subject, LogDate as 'Call Date', Contacts.ContactId, Contacts.Descriptor From LogItems INNER JOIN
-             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND Tag=8 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
+             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND LogItems.Type=5 AND Tag=8 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
 
         If ShowDrillTable(query) IsNot Nothing Then
             With DataGridView1
@@ -868,7 +868,7 @@ Public Class Form1
     Private Sub Panel18_Click(sender As Object, e As EventArgs) Handles Panel18.Click, Label31.Click, Label30.Click
         currentPanelTag = Panel18.Tag
         Dim query As String = String.Format("Select ShortUser as Consultant, Contacts.DisplayName as Name, Contacts.Type as 'Contact Type', Subject, LogDate as 'Call Date', Contacts.ContactId, Contacts.Descriptor From LogItems INNER JOIN
-             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND Tag=0 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
+             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND LogItems.Type=5 AND Tag=0 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
 
         If ShowDrillTable(query) IsNot Nothing Then
             With DataGridView1
@@ -884,7 +884,7 @@ Public Class Form1
     Private Sub Panel2_Click(sender As Object, e As EventArgs) Handles Panel2.Click, Label33.Click, Label34.Click
         currentPanelTag = Panel2.Tag
         Dim query As String = String.Format("Select ShortUser as Consultant, Contacts.DisplayName as Name, Contacts.Type as 'Contact Type', Subject, LogDate as 'Call Date', Contacts.ContactId, Contacts.Descriptor From LogItems INNER JOIN
-             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND Tag=3 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
+             Contacts ON LogItems.ItemId = Contacts.ContactId Where Icon = 14 AND LogItems.Type=5 AND Tag=3 AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortUser=N'{2}' Order By LogDate DESC", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
 
         If ShowDrillTable(query) IsNot Nothing Then
             With DataGridView1

@@ -112,18 +112,25 @@ Public Class JobTests
     <InlineData("Cancel", "Dev")>
     Public Sub InterviewEditIsSavedOnlyOnOK(button As String, saved As String)
         SeedWeek()
+        Dim shown As String = Nothing
         Using form = Open("Alice Smith"), timer As New Timer With {.Interval = 200}
             AddHandler timer.Tick, Sub()
                                        Dim dialog As Form = Application.OpenForms.Cast(Of Form).Last
                                        If dialog Is form Then Exit Sub
                                        timer.Stop()
-                                       CType(dialog.Controls("Grid"), DataGridView).Rows(0).Cells("Job").Value = "Senior Dev"
+                                       Dim grid As DataGridView = CType(dialog.Controls("Grid"), DataGridView)
+                                       shown = grid.Rows(0).Cells("Job").Value.ToString
+                                       grid.Rows(0).Cells("Job").Value = "Senior Dev"
                                        CType(dialog.Controls(button), Button).PerformClick()
                                    End Sub
             Click(form.Panel7)
             timer.Start()
             DoubleClickRow(form, 0)
             Assert.Equal(saved, RSObjectModel.Application.DataService.DataServer.GetItem("Interviews", "I1", "Job"))
+            ' Opened again, the dialog shows what was saved, not an edit that was cancelled.
+            timer.Start()
+            DoubleClickRow(form, 0)
+            Assert.Equal(saved, shown)
         End Using
     End Sub
 

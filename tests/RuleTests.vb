@@ -20,7 +20,7 @@ Public Class RuleTests
             Click(form.Label34)
             Assert.Equal({"Call 3"}, Cells(form, "Subject"))
             Click(form.Panel16)
-            Assert.Equal({"Call 9", "Other type"}, Cells(form, "Subject").OrderBy(Function(s) s))
+            Assert.Equal({"Call 9"}, Cells(form, "Subject"))
         End Using
     End Sub
 
@@ -94,7 +94,7 @@ Public Class RuleTests
         Using form = Open("Alice Smith")
             Assert.Equal("2", form.Label7.Text)
             Click(form.Panel9)
-            Assert.Equal({"BD lunch", "BD note", "business development"}, Cells(form, "Subject").OrderBy(Function(s) s))
+            Assert.Equal({"BD lunch", "business development"}, Cells(form, "Subject").OrderBy(Function(s) s))
         End Using
     End Sub
 End Class

@@ -78,6 +78,10 @@ Namespace RSObjectModel
                                      grid.EndEdit()
                                      BindingContext(view).EndCurrentEdit()
                                  End Sub
+            AddHandler cancel.Click, Sub()
+                                         grid.CancelEdit()
+                                         BindingContext(view).CancelCurrentEdit()
+                                     End Sub
             Controls.AddRange({grid, ok, cancel})
             AcceptButton = ok
             CancelButton = cancel
