@@ -64,7 +64,7 @@ Public Class Form1
 
         ' A Settings row with Id 259 switches to the MEP layout: three extra call tiles plus
         ' Panel2. IsMEP is read by ShowData and several count and drill-down methods.
-        Dim rows As DataRow() = CType(RSObjectModel.Application.CustomTables, DataSet).Tables("Settings").Select()
+        Dim rows As DataRow() = RSObjectModel.Application.CustomTables.Tables("Settings").Select()
         If rows.Count(Function(p) p("Id") = 259) = 0 Then
             Panel16.Visible = False
             Panel17.Visible = False
@@ -357,7 +357,7 @@ Public Class Form1
 
         ' shortUser is looked up in the Users table by Username. First throws if the name is not
         ' there.
-        shortUser = CType(RSObjectModel.Application.CustomTables.tables.item("Users"), DataTable).Select.First(Function(p) p("Username") = currentUser)("ShortUser")
+        shortUser = RSObjectModel.Application.CustomTables.Tables("Users").Select.First(Function(p) p("Username") = currentUser)("ShortUser")
         ComboBox1.Visible = False
         ShowData()
     End Sub
@@ -469,7 +469,7 @@ Public Class Form1
         ' A Settings row with Id 231 narrows sales calls to Type 5 entries whose subject starts
         ' with "business develop" or "BD". Otherwise every Icon 14 log entry counts. Panel9_Click
         ' checks the same setting.
-        Dim rows As DataRow() = CType(RSObjectModel.Application.CustomTables, DataSet).Tables("Settings").Select()
+        Dim rows As DataRow() = RSObjectModel.Application.CustomTables.Tables("Settings").Select()
         If rows.Count(Function(p) p("Id") = 231) > 0 Then
             sql = String.Format("Select count(*) From LogItems Where Icon = 14 AND Type=5 AND (Subject like 'business develop%' OR Subject like 'BD%') and LogDate>='{0}' AND LogDate<= '{1}' AND shortuser=N'{2}'", sDate, eDate, SqlText(shortUser))
         Else
@@ -711,7 +711,7 @@ Public Class Form1
     Private Sub Panel9_Click(sender As Object, e As EventArgs) Handles Panel9.Click, Label13.Click, Label7.Click
         currentPanelTag = Panel9.Tag
         Dim query As String
-        Dim rows As DataRow() = CType(RSObjectModel.Application.CustomTables, DataSet).Tables("Settings").Select()
+        Dim rows As DataRow() = RSObjectModel.Application.CustomTables.Tables("Settings").Select()
         If rows.Count(Function(p) p("Id") = 231) > 0 Then
             ' Here setting 231 is checked before IsMEP. The list filters on subject with 231, on
             ' tag 1 with MEP, and otherwise lists every Icon 14 entry.
