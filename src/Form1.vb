@@ -377,8 +377,7 @@ Public Class Form1
         ' both inclusive, so a one-day period covers the whole day. Companies are matched on
         ' Owner, not Username.
         Dim sql As String = String.Format("Select count(*) from Companies where Owner='{0}' AND Regdate >='{1}T00:00:00' AND RegDate <= '{2}T23:59:59'", SqlText(currentUser), startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
     End Function
 
     Private Function CandidateCalls() As Integer
@@ -396,32 +395,27 @@ Public Class Form1
                             AND LogDate>='{0}' AND LogDate<= '{1}' AND shortuser=N'{2}')", sDate, eDate, SqlText(shortUser))
         End If
 
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
 
     End Function
     Private Function CandidatesAdded() As Integer
         Dim sql As String = String.Format("Select count(*) from Contacts where Descriptor=2 AND Username='{0}' AND Regdate >='{1}T00:00:00' AND RegDate <= '{2}T23:59:59'", SqlText(currentUser), startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
     End Function
 
     Private Function ClientsAdded() As Integer
         Dim sql As String = String.Format("Select count(*) from Contacts where Descriptor=1 AND Username='{0}' AND Regdate >='{1}T00:00:00' AND RegDate <= '{2}T23:59:59'", SqlText(currentUser), startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
     End Function
 
     Private Function Meetings() As Integer
         Dim sql As String = String.Format("Select count(*) From DiaryTable where Username='{0}' AND Icon=2 AND Type=10 AND Itemdate >='{1}T00:00:00' AND ItemDate <= '{2}T23:59:59' ", SqlText(currentUser), startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
     End Function
 
     Private Function NewVacancies() As Integer
         Dim sql As String = String.Format("Select Count (*) From Vacancies Where RegDate>='{0}T00:00:00' AND RegDate<= '{1}T23:59:59' AND Username=N'{2}'", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(currentUser))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
 
     End Function
     Private Function HeadHuntCalls() As Integer
@@ -429,8 +423,7 @@ Public Class Form1
         Dim sql As String = String.Format("Select count(*) From LogItems Where Icon = 14 AND Subject like 'Headhunt%' AND LogDate>='{0}T00:00:00' AND LogDate<= '{1}T23:59:59' AND shortuser=N'{2}'", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(shortUser))
 
 
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
 
     End Function
     ''' <summary>
@@ -453,13 +446,11 @@ Public Class Form1
 
     Private Function Interviews() As Integer
         Dim sql As String = String.Format("Select Count (*) From Interviews Where InterviewDate >='{0}T00:00:00' AND InterviewDate <= '{1}T23:59:59' AND Username=N'{2}'", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(currentUser))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
     End Function
     Private Function VacanciesFilled() As Integer
         Dim sql As String = String.Format("Select Count (*) From Placements Where DatePlaced>='{0}T00:00:00' AND DatePlaced<= '{1}T23:59:59' AND Username=N'{2}'", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(currentUser))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
 
     End Function
     Private Function SalesCalls() As Integer
@@ -475,8 +466,7 @@ Public Class Form1
         Else
             sql = String.Format("Select count(*) From LogItems Where Icon = 14 AND LogDate>='{0}' AND LogDate<= '{1}' AND shortuser=N'{2}'", sDate, eDate, SqlText(shortUser))
         End If
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
 
     End Function
     ''' <summary>
@@ -488,8 +478,7 @@ Public Class Form1
         Dim eDate As String = endDate.ToString("yyyy-MM-ddT23:59:59")
         Dim sql As String
         sql = String.Format("Select count(*) From LogItems Where Icon = 14 AND Type=5 AND tag=1 and LogDate>='{0}' AND LogDate<= '{1}' AND shortuser=N'{2}'", sDate, eDate, SqlText(shortUser))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
 
     End Function
 
@@ -498,8 +487,7 @@ Public Class Form1
         Dim eDate As String = endDate.ToString("yyyy-MM-ddT23:59:59")
         Dim sql As String
         sql = String.Format("Select count(*) From LogItems Where Icon = 14 AND Type=5 AND tag=9 and LogDate>='{0}' AND LogDate<= '{1}' AND shortuser=N'{2}'", sDate, eDate, SqlText(shortUser))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
 
     End Function
     Private Function MEPLinkedIn() As Integer
@@ -507,8 +495,7 @@ Public Class Form1
         Dim eDate As String = endDate.ToString("yyyy-MM-ddT23:59:59")
         Dim sql As String
         sql = String.Format("Select count(*) From LogItems Where Icon = 14 AND Type=5 AND tag=8 and LogDate>='{0}' AND LogDate<= '{1}' AND shortuser=N'{2}'", sDate, eDate, SqlText(shortUser))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
 
     End Function
     Private Function MEPCandNewCalls() As Integer
@@ -516,8 +503,7 @@ Public Class Form1
         Dim eDate As String = endDate.ToString("yyyy-MM-ddT23:59:59")
         Dim sql As String
         sql = String.Format("Select count(*) From LogItems Where Icon = 14 AND Type=5 AND tag=0 and LogDate>='{0}' AND LogDate<= '{1}' AND shortuser=N'{2}'", sDate, eDate, SqlText(shortUser))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
 
     End Function
     Private Function MEPWarmClientCalls() As Integer
@@ -525,8 +511,7 @@ Public Class Form1
         Dim eDate As String = endDate.ToString("yyyy-MM-ddT23:59:59")
         Dim sql As String
         sql = String.Format("Select count(*) From LogItems Where Icon = 14 AND Type=5 AND tag=3 and LogDate>='{0}' AND LogDate<= '{1}' AND shortuser=N'{2}'", sDate, eDate, SqlText(shortUser))
-        Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
-        Return count
+        Return RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
 
     End Function
 #End Region
