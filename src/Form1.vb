@@ -436,11 +436,11 @@ Public Class Form1
         Dim count As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql)
         ' Filters on Vacancies.Username, so a CV sent on another consultant's vacancy is not
         ' counted here.
-        Dim sql1 As String = String.Format("Select Count (*) From Candidateslist2 INNER JOIN
+        Dim candidatesListSql As String = String.Format("Select Count (*) From Candidateslist2 INNER JOIN
              Vacancies ON CandidatesList2.JobNumber = Vacancies.JobNumber 
              Where CVSent='True' AND DateCVSent>='{0}T00:00:00' AND DateCVSent<= '{1}T23:59:59' AND Vacancies.Username=N'{2}'", startDate.ToString("yyyy-MM-dd"), endDate.ToString("yyyy-MM-dd"), SqlText(currentUser))
-        Dim count1 As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(sql1)
-        Return count + count1
+        Dim candidatesListCount As Integer = RSObjectModel.Application.DataService.DataProperties.GetCount(candidatesListSql)
+        Return count + candidatesListCount
 
     End Function
 
@@ -921,12 +921,12 @@ Public Class Form1
                     RSObjectModel.Application.Factory.ShowContact(id, name, ContactType)
 
                 Case 5
-                    Dim pfe As String = BindingSource1.Item(currentRowIndex)("Event").ToString
+                    Dim journalEvent As String = BindingSource1.Item(currentRowIndex)("Event").ToString
 
-                    ' pfe is the raw Event text. 9 opens the candidate by CandId, and 27 opens the
+                    ' journalEvent is the raw Event text. 9 opens the candidate by CandId, and 27 opens the
                     ' vacancy by JobNumber and the company looked up in Panel8_Click. A blank key
                     ' opens nothing.
-                    Select Case pfe
+                    Select Case journalEvent
                         Case 9
                             If String.IsNullOrWhiteSpace(BindingSource1.Item(currentRowIndex)("CandId").ToString) Then
                                 Exit Sub
@@ -972,9 +972,8 @@ Public Class Form1
 
                     Dim IntForm = RSObjectModel.Application.Factory.GetNewInterview(Datasource, ID)
 
-                    ' 1 is DialogResult.OK, and the data object is saved only then. The dialog is
-                    ' disposed either way.
-                    If IntForm.ShowDialog = 1 Then
+                    ' The data object is saved only on OK. The dialog is disposed either way.
+                    If IntForm.ShowDialog = DialogResult.OK Then
                         Datasource.Save()
                     End If
                     IntForm.Dispose()
